@@ -8,7 +8,7 @@ Public Class Form1
         ' Port 587 with EnableSsl means STARTTLS; SmtpClient does not support implicit SSL on port
         ' 465.
         smtp.Port = 587
-        smtp.Host = "smtp.gmail.com"
+        smtp.Host = My.Settings.SmtpHost
         smtp.EnableSsl = True
         mail = New MailMessage
         mail.From = New MailAddress(TextBox4.Text)
