@@ -10,14 +10,21 @@ Public Class Form1
         smtp.Port = 587
         smtp.Host = My.Settings.SmtpHost
         smtp.EnableSsl = True
-        mail = New MailMessage
-        mail.From = New MailAddress(TextBox4.Text)
-        mail.To.Add(TextBox3.Text)
-        mail.Subject = TextBox5.Text
-        mail.Body = TextBox6.Text
-        ' Send blocks and throws on failure, so the confirmation shows only after a successful
-        ' send.
-        smtp.Send(mail)
-        MsgBox("Mail Sent!", , "Sent")
+        Try
+            mail = New MailMessage
+            mail.From = New MailAddress(TextBox4.Text)
+            mail.To.Add(TextBox3.Text)
+            mail.Subject = TextBox5.Text
+            mail.Body = TextBox6.Text
+            ' Send blocks and throws on failure, so the confirmation shows only after a successful
+            ' send.
+            smtp.Send(mail)
+            MsgBox("Mail Sent!", , "Sent")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
+        Finally
+            mail.Dispose()
+            smtp.Dispose()
+        End Try
     End Sub
 End Class

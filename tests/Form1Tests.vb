@@ -2,7 +2,7 @@
 Public Class Form1Tests
     Private Shared ReadOnly Outbox As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "outbox")
 
-    Private sentBoxShown As Boolean
+    Private ReadOnly boxesShown As New List(Of String)
 
     Public Sub New()
         E_mail_Sender.My.MySettings.Default("SmtpHost") = "localhost"
@@ -15,21 +15,21 @@ Public Class Form1Tests
         Assert.Equal(16, form.Icon.Width)
     End Sub
 
-    ' Fills the shown main form, presses Send and closes the "Sent" box; returns the new outbox files.
-    Private Function Send(password As String, recipients As String) As String()
+    ' Fills the shown main form, presses Send and closes the box it shows; returns the new outbox files.
+    Private Function Send(password As String, recipients As String, Optional sender As String = "user@gmail.com") As String()
         Dim before = Directory.GetFiles(Outbox)
         Dim form = E_mail_Sender.My.MyProject.Forms.Form1
         Dim closer As New Timer With {.Interval = 100}
         AddHandler closer.Tick, Sub()
-                                    Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "Sent")
-                                    If box IsNot Nothing Then sentBoxShown = True : box.Close()
+                                    Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot form)
+                                    If box IsNot Nothing Then boxesShown.Add(box.Text) : box.Close()
                                 End Sub
         form.Show()
         Try
             form.TextBox1.Text = "user@gmail.com"
             form.TextBox2.Text = password
             form.TextBox3.Text = recipients
-            form.TextBox4.Text = "user@gmail.com"
+            form.TextBox4.Text = sender
             form.TextBox5.Text = "Hello"
             form.TextBox6.Text = "Hi there"
             closer.Start()
@@ -44,7 +44,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub SendMailsTheFormToEachRecipientAfterLogin()
         Dim mail = File.ReadAllText(Send("secret", "a@example.com, b@example.com").Single())
-        Assert.True(sentBoxShown)
+        Assert.Equal({"Sent"}, boxesShown)
         Assert.Contains("X-Authenticated-User: user@gmail.com", mail)
         Assert.Contains("From: user@gmail.com", mail)
         Assert.Contains("To: a@example.com, b@example.com", mail)
@@ -53,11 +53,10 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub SendFailsWithoutSendingOnWrongPasswordOrEmptyTo()
-        Dim before = Directory.GetFiles(Outbox).Length
-        Assert.Throws(Of Net.Mail.SmtpException)(Sub() Send("wrong", "a@example.com"))
-        Assert.Throws(Of ArgumentException)(Sub() Send("secret", ""))
-        Assert.False(sentBoxShown)
-        Assert.Equal(before, Directory.GetFiles(Outbox).Length)
+    Public Sub SendShowsAnErrorWithoutSendingOnWrongPasswordOrBadAddress()
+        Assert.Empty(Send("wrong", "a@example.com"))
+        Assert.Empty(Send("secret", ""))
+        Assert.Empty(Send("secret", "a@example.com", "not an address"))
+        Assert.Equal({"Error", "Error", "Error"}, boxesShown)
     End Sub
 End Class
