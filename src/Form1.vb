@@ -11,7 +11,6 @@ Public Class Form1
         smtp.Host = My.Settings.SmtpHost
         smtp.EnableSsl = True
         Try
-            mail = New MailMessage
             mail.From = New MailAddress(TextBox4.Text)
             mail.To.Add(TextBox3.Text)
             mail.Subject = TextBox5.Text
